@@ -262,7 +262,7 @@ Module Module1
 
         ' Output document and save
         '-------------------------
-        Dim renderer As New PdfDocumentRenderer(True, PdfSharp.Pdf.PdfFontEmbedding.Always)
+        Dim renderer As New PdfDocumentRenderer(True)
         renderer.Document = document
         renderer.RenderDocument()
 

@@ -1,0 +1,3 @@
+Public Class frmCacheAdd
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmCacheDelete
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmCellSate
+    Inherits System.Windows.Forms.Form
+End Class

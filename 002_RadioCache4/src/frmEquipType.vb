@@ -1,0 +1,3 @@
+Public Class frmEquipType
+    Inherits System.Windows.Forms.Form
+End Class

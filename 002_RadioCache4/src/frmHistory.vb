@@ -1,0 +1,3 @@
+Public Class frmHistory
+    Inherits System.Windows.Forms.Form
+End Class

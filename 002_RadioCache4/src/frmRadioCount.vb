@@ -1,0 +1,3 @@
+Public Class frmRadioCount
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRadioType
+    Inherits System.Windows.Forms.Form
+End Class

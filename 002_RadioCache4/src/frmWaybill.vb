@@ -1,0 +1,3 @@
+Public Class frmWaybill
+    Inherits System.Windows.Forms.Form
+End Class
