@@ -365,10 +365,10 @@ Public Class frmRadio
     ' Determine which Combo box is selected. {For check out date 1,2 or 3 SQL statements will be required}
     Select Case r
       Case 0
-        ' When nothing is selected, the first row is used. The handler sets i to 0 as well, and
+        ' When nothing is selected, the row shown is used: i, which the handler sets again, and
         ' the WHERE clauses below use i.
         If cmbRadio.SelectedIndex = -1 Then
-          cmbRadio.SelectedIndex = 0
+          cmbRadio.SelectedIndex = i
         End If
         wRecordPlaceMarker = cmbRadio.SelectedIndex
         ' Item(21) is the historyId. A value of 0 means the radio has no open History row, so an
@@ -383,7 +383,7 @@ Public Class frmRadio
         End If
       Case 1
         If cmbName.SelectedIndex = -1 Then
-          cmbName.SelectedIndex = 0
+          cmbName.SelectedIndex = i
         End If
         wRecordPlaceMarker = cmbName.SelectedIndex
         If oDT_RadioDataX(r).Rows(cmbName.SelectedIndex).Item(21) = 0 Then
@@ -394,7 +394,7 @@ Public Class frmRadio
         End If
       Case 2
         If cmbResource.SelectedIndex = -1 Then
-          cmbResource.SelectedIndex = 0
+          cmbResource.SelectedIndex = i
         End If
         wRecordPlaceMarker = cmbResource.SelectedIndex
         If oDT_RadioDataX(r).Rows(cmbResource.SelectedIndex).Item(21) = 0 Then
@@ -405,7 +405,7 @@ Public Class frmRadio
         End If
       Case 3
         If cmbCellSate.SelectedIndex = -1 Then
-          cmbCellSate.SelectedIndex = 0
+          cmbCellSate.SelectedIndex = i
         End If
         wRecordPlaceMarker = cmbCellSate.SelectedIndex
         If oDT_RadioDataX(r).Rows(cmbCellSate.SelectedIndex).Item(21) = 0 Then

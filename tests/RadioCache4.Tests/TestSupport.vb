@@ -12,14 +12,17 @@ Public Module TestSupport
 
     ''' <summary>The texts of the message boxes answered since the last NewDatabase.</summary>
     Public Messages As New List(Of String)
-    ''' <summary>The button that the next message boxes are answered with: "OK", "Yes" or "No".</summary>
+    ''' <summary>The button that the next Yes/No boxes are answered with: "Yes" or "No".</summary>
     Public Answer As String = "OK"
 
     ''' <summary>
-    ''' Makes RadioCache4.db from the schema in a new folder, points the program's globals at it
+    ''' Closes the forms an earlier test left open, makes RadioCache4.db from the schema in a new folder, points the program's globals at it
     ''' and adds incident 1, "Test Fire", number "CA-TST-000001".
     ''' </summary>
     Public Function NewDatabase() As String
+        For Each wForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            wForm.Close()
+        Next
         Dim wDir As String = Path.Combine(Path.GetTempPath(), "rc4test_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(wDir, "Waybills"))
         RadioCache4.gPath = wDir
@@ -81,9 +84,11 @@ Public Module TestSupport
             If wForm.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim wText As FieldInfo = wForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Messages.Add(CStr(wText.GetValue(wForm)))
-            For Each wButton As Button In wForm.Controls.OfType(Of Button)()
-                If wButton.Text.Replace("&", "") = Answer Then wButton.PerformClick() : Exit For
-            Next
+            ' A box without the Answer button (a plain OK box) is answered with its only button.
+            Dim wButtons As List(Of Button) = wForm.Controls.OfType(Of Button)().ToList()
+            Dim wButton As Button = wButtons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer)
+            If wButton Is Nothing Then wButton = wButtons(0)
+            wButton.PerformClick()
         Next
     End Sub
 
