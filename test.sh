@@ -3,7 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 
-packages="mono-complete xvfb libgdiplus sqlite3 poppler-utils python3-aiosmtpd"
+packages="mono-complete xvfb libgdiplus sqlite3 poppler-utils python3-aiosmtpd openssl"
 missing=$(for p in $packages; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 if [ -n "$missing" ]; then
   apt-get update -qq
@@ -17,6 +17,9 @@ if [ -z "${DISPLAY:-}" ]; then
   sleep 1
 fi
 export MONO_IOMAP=all
+
+# SendGmail's tests talk to the SMTP stand-in on 127.0.0.1:587.
+bash stubs/start-smtp.sh
 
 runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 status=0; passed=0; failed=0
