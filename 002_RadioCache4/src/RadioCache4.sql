@@ -70,3 +70,25 @@ SELECT Radio.*,
   Radio.resourceNbr1 || '-' || Radio.resourceNbr2 AS resourceNbr,
   RadioType.radioTypeDesc
 FROM Radio LEFT JOIN RadioType ON Radio.radioTypeId = RadioType.radioTypeId;
+
+-- Personnel: frmPersonnel adds and changes the people of an incident, frmPersonnelChart charts
+-- them. lastWorkDate is yyyy-MM-dd, so it sorts as text. No form edits JobTitle: a seed list of
+-- communications unit titles.
+CREATE TABLE JobTitle (
+  jobTitle_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  jobTitleDesc TEXT NOT NULL);
+INSERT INTO JobTitle (jobTitle_Id, jobTitleDesc) VALUES (1, 'COML');
+INSERT INTO JobTitle (jobTitle_Id, jobTitleDesc) VALUES (2, 'COMT');
+INSERT INTO JobTitle (jobTitle_Id, jobTitleDesc) VALUES (3, 'INCM');
+INSERT INTO JobTitle (jobTitle_Id, jobTitleDesc) VALUES (4, 'RADO');
+INSERT INTO JobTitle (jobTitle_Id, jobTitleDesc) VALUES (5, 'THSP');
+
+CREATE TABLE Personnel (
+  personnel_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  incident_Id INTEGER NOT NULL,
+  resourceNbr1 TEXT NOT NULL DEFAULT '',
+  resourceNbr2 TEXT NOT NULL DEFAULT '',
+  firstName TEXT NOT NULL DEFAULT '',
+  lastName TEXT NOT NULL,
+  jobTitle_Id INTEGER NOT NULL,
+  lastWorkDate TEXT NOT NULL);
