@@ -70,3 +70,35 @@ SELECT Radio.*,
   Radio.resourceNbr1 || '-' || Radio.resourceNbr2 AS resourceNbr,
   RadioType.radioTypeDesc
 FROM Radio LEFT JOIN RadioType ON Radio.radioTypeId = RadioType.radioTypeId;
+
+-- Equipment: equipment types, the incident's equipment items and the items chosen for a waybill.
+CREATE TABLE EquipType (
+  equipTypeId INTEGER PRIMARY KEY AUTOINCREMENT,
+  nfesNbr TEXT NOT NULL DEFAULT '',
+  equipTypeDesc TEXT NOT NULL DEFAULT '',
+  weight REAL NOT NULL DEFAULT 0);
+
+CREATE TABLE Equip (
+  equipId INTEGER PRIMARY KEY AUTOINCREMENT,
+  incidentId INTEGER NOT NULL,
+  equipTypeId INTEGER NOT NULL,
+  kit TEXT NOT NULL DEFAULT '',
+  serialNbr TEXT NOT NULL DEFAULT '',
+  qty INTEGER NOT NULL DEFAULT 1);
+
+-- frmWaybill stores here the ids of the items chosen (gWaybillSelects) before Doc_Waybill runs.
+CREATE TABLE WaybillSelect (equipId INTEGER NOT NULL);
+
+-- Doc_Waybill reads Q_Waybill by position: 0 S #, 1 kit, 2 NFES, 3 description, 4 quantity and
+-- 5 the row's weight (quantity times the weight of one piece).
+CREATE VIEW Q_Waybill AS
+SELECT Equip.serialNbr, Equip.kit, EquipType.nfesNbr, EquipType.equipTypeDesc, Equip.qty,
+  Equip.qty * EquipType.weight AS weight
+FROM WaybillSelect
+  JOIN Equip ON WaybillSelect.equipId = Equip.equipId
+  JOIN EquipType ON Equip.equipTypeId = EquipType.equipTypeId
+ORDER BY Equip.equipId;
+
+-- Its first column is the waybill's total weight.
+CREATE VIEW Q_Waybill_Weight AS
+SELECT TOTAL(weight) AS totalWeight FROM Q_Waybill;
