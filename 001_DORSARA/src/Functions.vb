@@ -3,7 +3,7 @@ Imports System.Net.Mail
 
 Public Class Functions
     Public Function ReadFile(ByVal aPath As String, ByVal aFileName As String) As Array
-        Dim file As System.IO.FileStream
+        Dim file As System.IO.FileStream = Nothing
         Dim lFile As String
         Dim reader As System.IO.StreamReader
         Dim lLine As String
@@ -37,12 +37,13 @@ Public Class Functions
 
             lContents = "************* WriteErrorLog Exception ******************" & vbNewLine & lContents
 
+            If file IsNot Nothing Then file.Close()
             Return Nothing
         End Try
         Return lData
     End Function
     Public Function WriteFile(ByVal aPath As String, ByVal aFileName As String, ByVal aLines() As String) As String
-        Dim file As System.IO.FileStream
+        Dim file As System.IO.FileStream = Nothing
         Dim lFile As String
         Dim writer As System.IO.StreamWriter
         Dim lIndex As Integer
@@ -65,6 +66,13 @@ Public Class Functions
             writer = Nothing
             file = Nothing
         Catch ex As Exception
+            ' A failed write returns the error text; success returns Nothing.
+            lContents = ex.Message
+            ' The file is released even when its last bytes can't be written either.
+            Try
+                If file IsNot Nothing Then file.Close()
+            Catch
+            End Try
             Return lContents
         End Try
         Return Nothing
