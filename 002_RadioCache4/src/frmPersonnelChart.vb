@@ -33,27 +33,30 @@ Public Class frmPersonnelChart
             & " where incident_Id=" & gIncidentId & " order by " & wSortName
 
         oConn = oFun.OpenConnection(gDB_path)
-        oDT_Personnel = oFun.ReadDB(oConn, wSQL)
-        dg1.DataSource = oDT_Personnel
+        Try
+            oDT_Personnel = oFun.ReadDB(oConn, wSQL)
+            dg1.DataSource = oDT_Personnel
 
-        i = 0
-        ' Right after binding, grid row j shows table row j.
-        For j = 0 To oDT_Personnel.Rows.Count - 1
+            i = 0
+            ' Right after binding, grid row j shows table row j.
+            For j = 0 To oDT_Personnel.Rows.Count - 1
 
-            wDaysLeft = CalcDaysLeft(oDT_Personnel.Rows(j).Item(4)) 'lastWorkDate
+                wDaysLeft = CalcDaysLeft(oDT_Personnel.Rows(j).Item(4)) 'lastWorkDate
 
-            ' A last day of today or earlier gets no shading and a blank Days Left.
-            If wDaysLeft > 0 Then 'fill in these days
-                dg1.Rows(j).Cells(5).Value = wDaysLeft + 2 ' + 2 as today is zero 'days left'
-                dg1.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomRight
-                ' The cap of 19 keeps shading inside column 25. For example, 3 days left shades
-                ' columns 6 to 10.
-                For i = 0 To Math.Min(wDaysLeft + 1, 19)
-                    dg1.Rows(j).Cells(6 + i).Style.BackColor = Color.LightGreen
-                Next
-            End If
-        Next
-        oFun.CloseDB(oConn)
+                ' A last day of today or earlier gets no shading and a blank Days Left.
+                If wDaysLeft > 0 Then 'fill in these days
+                    dg1.Rows(j).Cells(5).Value = wDaysLeft + 1 ' + 1 as today counts as a day left
+                    dg1.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomRight
+                    ' The cap of 19 keeps shading inside column 25. For example, a last day 3 days
+                    ' away shades columns 6 to 9, today to that day.
+                    For i = 0 To Math.Min(wDaysLeft, 19)
+                        dg1.Rows(j).Cells(6 + i).Style.BackColor = Color.LightGreen
+                    Next
+                End If
+            Next
+        Finally
+            oFun.CloseDB(oConn)
+        End Try
 
         dg1.Columns(0).Visible = False
         dg1.Columns(1).Width = 65
@@ -71,7 +74,8 @@ Public Class frmPersonnelChart
         Dim NowDate As Date
         Dim wLastDate As Date
 
-        NowDate = Now()
+        ' Whole days are counted from today's date, not from the current time
+        NowDate = Today
         wLastDate = CDate(aLastDate)
         CalcDaysLeft = CInt(DateDiff(DateInterval.Day, NowDate, wLastDate))
 
