@@ -67,6 +67,8 @@ Public Class frmRadio
     ' here, after loading and before LoadSelectRadio reads it.
     r = wDataTableMarker
     i = wRecordPlaceMarker
+    ' A saved row that the reload no longer holds falls back to the first radio.
+    If i >= oDT_RadioDataX(r).Rows.Count Then r = 0 : i = 0
     LoadSelectRadio()
 
   End Sub
@@ -501,7 +503,7 @@ Public Class frmRadio
 
       wSql2 = "Update Radio set historyId=" & wDT_Data.Rows(0).Item(0) & " WHERE ID = " & oDT_RadioDataX(r).Rows(i).Item(0)
       wError = oFun.UpdateDB(oConn, wSql2)
-      If wError = False Then
+      If wError <> "True" Then
         wError = "HistoryID update only failed " & vbCrLf & wError
         MessageBox.Show(wError, gMsgText)
         oFun.CloseDB(oConn)
@@ -554,7 +556,7 @@ Public Class frmRadio
     'Execute the SQL statements to update checked out radio and history
     oConn = oFun.OpenConnection(gDB_path)
     wError = oFun.TransactionDB(oConn, wSQL)
-    If wError = False Then
+    If wError <> "True" Then
       MessageBox.Show(wError, gMsgText)
       oFun.CloseDB(oConn)
       Exit Sub
@@ -732,8 +734,12 @@ Public Class frmRadio
     ' Only the radio table and its combo are reloaded. The other three lists and the displayed
     ' record stay as they were.
     If wfrm.parmRadioCache Then
+      Dim wTable As Integer = r, wRow As Integer = i
       LoadRadioData()
       LoadComboRadio()
+      ' The combo loader moves the cursor, which must still point at the displayed record.
+      r = wTable
+      i = wRow
     End If
     wfrm.Close()
 

@@ -147,6 +147,55 @@ Public Class MainScreenTests
     End Sub
 
     <Fact>
+    Public Sub CheckInThatTheDatabaseRefusesShowsTheErrorAndChangesNothing()
+        Dim wForm As frmRadio = OpenScreen()
+        wForm.cmbName.SelectedIndex = 0
+        Using wLock As New System.Data.SQLite.SQLiteConnection("Data Source=" & gDB_path)
+            wLock.Open()
+            Using wCmd As New System.Data.SQLite.SQLiteCommand("BEGIN EXCLUSIVE", wLock)
+                wCmd.ExecuteNonQuery()
+            End Using
+            Answer = "Yes"
+            Answering(Sub() wForm.btnCheckIn.PerformClick())
+        End Using
+        Assert.Contains("database is locked", LastMessage())
+        Assert.Equal("Zed|", Scalar("SELECT Radio.lastName || '|' || checkInDate FROM Radio JOIN History USING (historyId) WHERE id = 1"))
+        wForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CheckInOfTheLastNameListedAfterASaveFromThatListShowsTheFirstRadio()
+        Dim wForm As frmRadio = OpenScreen()
+        Sql("UPDATE Radio SET firstName = 'Cy', lastName = 'Abe', resourceNbr1 = 'E', resourceNbr2 = '7', checkOutDate = '12/02/2026' WHERE id = 2")
+        wForm.mnuFile_RefreshData.PerformClick()
+        wForm.cmbName.SelectedIndex = 1
+        Answering(Sub() wForm.btnSave.PerformClick())
+        Answer = "Yes"
+        Answering(Sub() wForm.btnCheckIn.PerformClick())
+        Assert.Equal("", Scalar("SELECT lastName FROM Radio WHERE id = 1"))
+        Assert.Equal({"BK", "1", ""}, {wForm.txtRadioCache.Text, wForm.txtRadioNumber.Text, wForm.txtLastName.Text})
+        wForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CopyAndCheckInAfterTheEquipmentDialogSavedActOnTheRadioShown()
+        Dim wForm As frmRadio = OpenScreen()
+        Sql("INSERT INTO EquipType (nfesNbr, equipTypeDesc, weight) VALUES ('004390', 'Repeater Kit', 40)")
+        wForm.cmbRadio.SelectedIndex = 0
+        OnDialog(Of frmEquip)(Sub(d)
+                                  d.txtKit.Text = "R1"
+                                  d.btnAdd.PerformClick()
+                                  d.btnClose.PerformClick()
+                              End Sub)
+        wForm.mnuEquipment_Equip.PerformClick()
+        wForm.mnuTransfer_Copy.PerformClick()
+        Answer = "Yes"
+        Answering(Sub() wForm.btnCheckIn.PerformClick())
+        Assert.Equal(Format(Now, "MM/dd/yyyy"), Scalar("SELECT checkInDate FROM History WHERE historyId = 1"))
+        wForm.Close()
+    End Sub
+
+    <Fact>
     Public Sub BackupCopiesTheDatabaseAndProgramDirectoryNamesIt()
         Dim wForm As frmRadio = OpenScreen()
         Answering(Sub() wForm.mnuFile_BackupDB.PerformClick())
