@@ -42,9 +42,12 @@ Module Module1
         Dim lSQL As String = "SELECT * FROM DataVersion WHERE id=1"
         Dim lData As DataTable
         oConn = oFun.OpenConnection(gDB_path)
-        lData = oFun.ReadDB(oConn, lSQL)
-        gDB_versionDB = lData.Rows(0).Item(1)
-        oFun.CloseDB(oConn)
+        Try
+            lData = oFun.ReadDB(oConn, lSQL)
+            gDB_versionDB = lData.Rows(0).Item(1)
+        Finally
+            oFun.CloseDB(oConn)
+        End Try
         If gDB_versionProg <> gDB_versionDB Then
             CheckDB_Version = False
         Else
@@ -80,13 +83,15 @@ Module Module1
         lAddress = SeparateAddress(aShipTo)
 
         oConn = oFun.OpenConnection(gDB_path)
+        Try
+            lSQL = "Select * from Q_Waybill "
+            lData = oFun.ReadDB(oConn, lSQL)
 
-        lSQL = "Select * from Q_Waybill "
-        lData = oFun.ReadDB(oConn, lSQL)
-
-        lSQL = "Select * from Q_Waybill_Weight "
-        lWeight = oFun.ReadDB(oConn, lSQL)
-        oFun.CloseDB(oConn)
+            lSQL = "Select * from Q_Waybill_Weight "
+            lWeight = oFun.ReadDB(oConn, lSQL)
+        Finally
+            oFun.CloseDB(oConn)
+        End Try
 
         lItems = lData.Rows.Count
 
@@ -267,7 +272,7 @@ Module Module1
         renderer.RenderDocument()
 
         ' The directory must already exist for Save to succeed.
-        Dim filename As String = gWaybill_Directory & "\Waybills_" & Format(Now, "yy-MM-dd_hh-mm-ss") + ".pdf"
+        Dim filename As String = gWaybill_Directory & "\Waybills_" & Format(Now, "yy-MM-dd_HH-mm-ss") + ".pdf"
         renderer.PdfDocument.Save(filename)
 
         ' Opens the saved file with whatever program Windows associates with .pdf.
