@@ -3,7 +3,7 @@ Imports System.Net.Mail
 
 Public Class Functions
     Public Function ReadFile(ByVal aPath As String, ByVal aFileName As String) As Array
-        Dim file As System.IO.FileStream = Nothing
+        Dim file As System.IO.FileStream
         Dim lFile As String
         Dim reader As System.IO.StreamReader
         Dim lLine As String
@@ -43,7 +43,7 @@ Public Class Functions
         Return lData
     End Function
     Public Function WriteFile(ByVal aPath As String, ByVal aFileName As String, ByVal aLines() As String) As String
-        Dim file As System.IO.FileStream = Nothing
+        Dim file As System.IO.FileStream
         Dim lFile As String
         Dim writer As System.IO.StreamWriter
         Dim lIndex As Integer
