@@ -53,7 +53,7 @@ Partial Class frmRadio
     Me.mnuTransfer_Paste = New System.Windows.Forms.ToolStripMenuItem()
     Me.CellSatellitePhonesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
     Me.mnuCellUpdate = New System.Windows.Forms.ToolStripMenuItem()
-    Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+    Me.mnuPersonnel = New System.Windows.Forms.ToolStripMenuItem()
     Me.mnuPersonnel_Add = New System.Windows.Forms.ToolStripMenuItem()
     Me.mnuEquipment = New System.Windows.Forms.ToolStripMenuItem()
     Me.mnuEquipment_Equip = New System.Windows.Forms.ToolStripMenuItem()
@@ -226,7 +226,7 @@ Partial Class frmRadio
     '
     'MenuStrip1
     '
-    Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuRadio, Me.mnuTransfer, Me.CellSatellitePhonesToolStripMenuItem, Me.ToolStripMenuItem1, Me.mnuEquipment, Me.HelpToolStripMenuItem})
+    Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuRadio, Me.mnuTransfer, Me.CellSatellitePhonesToolStripMenuItem, Me.mnuPersonnel, Me.mnuEquipment, Me.HelpToolStripMenuItem})
     Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
     Me.MenuStrip1.Name = "MenuStrip1"
     Me.MenuStrip1.Size = New System.Drawing.Size(1104, 24)
@@ -345,12 +345,12 @@ Partial Class frmRadio
     Me.mnuCellUpdate.Size = New System.Drawing.Size(112, 22)
     Me.mnuCellUpdate.Text = "Update"
     '
-    'ToolStripMenuItem1
+    'mnuPersonnel
     '
-    Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPersonnel_Add, Me.mnuPersonnel_Chart})
-    Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-    Me.ToolStripMenuItem1.Size = New System.Drawing.Size(71, 20)
-    Me.ToolStripMenuItem1.Text = "Personnel"
+    Me.mnuPersonnel.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPersonnel_Add, Me.mnuPersonnel_Chart})
+    Me.mnuPersonnel.Name = "mnuPersonnel"
+    Me.mnuPersonnel.Size = New System.Drawing.Size(71, 20)
+    Me.mnuPersonnel.Text = "Personnel"
     '
     'mnuPersonnel_Add
     '
@@ -1033,7 +1033,7 @@ Partial Class frmRadio
   Friend WithEvents mnuHelp_About As ToolStripMenuItem
   Friend WithEvents Label24 As Label
   Friend WithEvents mnuFile_DatabaseName As ToolStripMenuItem
-  Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+  Friend WithEvents mnuPersonnel As ToolStripMenuItem
   Friend WithEvents mnuPersonnel_Add As ToolStripMenuItem
   Friend WithEvents mnuRadio_History As ToolStripMenuItem
   Friend WithEvents mnuTransfer As ToolStripMenuItem
