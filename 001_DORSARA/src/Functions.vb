@@ -7,8 +7,6 @@ Public Class Functions
         Dim lFile As String
         Dim reader As System.IO.StreamReader
         Dim lLine As String
-        Dim lContents As String = Nothing
-        Dim lIndex As Integer
         Dim lData() As String = Nothing
 
         Dim li As Integer = 0
@@ -34,9 +32,6 @@ Public Class Functions
             reader = Nothing
             file = Nothing
         Catch ex As Exception
-
-            lContents = "************* WriteErrorLog Exception ******************" & vbNewLine & lContents
-
             If file IsNot Nothing Then file.Close()
             Return Nothing
         End Try
@@ -108,15 +103,12 @@ Public Class Functions
     End Function
     Public Function OpenConnection(ByVal aPath_DBname As String) As SQLiteConnection
         Dim mDBconn As SQLiteConnection
-        Dim mDBcmd As SQLiteCommand
 
         ' Create connection to the database
         mDBconn = New SQLiteConnection("Data Source=" & aPath_DBname & ";Version=3")
-        mDBcmd = New SQLiteCommand
         ' The connection is returned open, and the caller is expected to release it through
         ' CloseDB.
         mDBconn.Open()
-        mDBcmd.Connection = mDBconn
         Return mDBconn
     End Function
     Public Function ReadDB(ByVal aConn As SQLiteConnection, ByVal aSql As String) As DataTable
@@ -134,58 +126,49 @@ Public Class Functions
         Return lDT
     End Function
     Public Function InsertDB(ByVal aConn As SQLiteConnection, ByVal aSql As String) As String
-        Dim lCmd As New SQLiteCommand
-        Dim lInsert As Integer
-        Dim lSql_err As String
+        Dim lCmd As SQLiteCommand
 
         lCmd = aConn.CreateCommand
         lCmd.Connection = aConn
         lCmd.CommandText = aSql
         Try
-            lInsert = lCmd.ExecuteNonQuery
+            lCmd.ExecuteNonQuery()
         Catch ex As Exception
-            lSql_err = ex.Message
-            Return lSql_err
+            Return ex.Message
         End Try
         ' Success is reported as the string "True", and failures as the exception message.
         Return "True"
     End Function
     Public Function DeleteDB(ByVal aConn As SQLiteConnection, ByVal aSQL As String) As String
-        Dim lCmd As New SQLiteCommand
-        Dim lDelete As Integer
-        Dim lSql_err As String
+        Dim lCmd As SQLiteCommand
 
         lCmd = aConn.CreateCommand
         lCmd.Connection = aConn
         lCmd.CommandText = aSQL
         Try
-            lDelete = lCmd.ExecuteNonQuery
+            lCmd.ExecuteNonQuery()
         Catch ex As Exception
-            lSql_err = ex.Message
-            Return lSql_err
+            Return ex.Message
         End Try
         Return "True"
     End Function
     Public Function UpdateDB(ByVal aConn As SQLiteConnection, ByVal aSql As String) As String
-        Dim lCmd As New SQLiteCommand
-        Dim lInsert As Integer
-        Dim ldb_err As String
+        Dim lCmd As SQLiteCommand
 
         lCmd = aConn.CreateCommand
         lCmd.Connection = aConn
         lCmd.CommandText = aSql
         Try
-            lInsert = lCmd.ExecuteNonQuery
+            lCmd.ExecuteNonQuery()
         Catch ex As Exception
-            ldb_err = ex.Message
-            Return ldb_err
+            Return ex.Message
         End Try
         Return "True"
     End Function
     Public Function TransactionDB(ByVal aConn As SQLiteConnection, ByVal aSql() As String) As String
         Dim lCmd As New SQLiteCommand
         Dim lIndex As Integer
-        Dim ldb_err As String = False
+        Dim ldb_err As String
 
         Try
             lCmd = aConn.CreateCommand
@@ -250,7 +233,6 @@ Public Class Functions
                 ' with one.
                 aWorkingPath = aProgramPath & aDB_Name
         End Select
-        aWorkingPath = aWorkingPath
         Return aWorkingPath
     End Function
 End Class
