@@ -71,16 +71,12 @@ Module Module1
 
         Dim document As New Document
         Dim section As Section = document.AddSection
-        Dim lTable As New Table
-        Dim lColumn As New Column
-        Dim lRow As New Row
+        Dim lRow As Row
         Dim lData, lWeight As DataTable        'Data table used to get values from database
         Dim i As Integer         'Counter
         Dim lSQL As String
         Dim lItems As Integer = 0     'Number of waybill rows
         Dim lAddress(4) As String       'Array of address strings
-
-        lAddress = SeparateAddress(aShipTo)
 
         oConn = oFun.OpenConnection(gDB_path)
         Try
@@ -107,8 +103,6 @@ Module Module1
         style.Font.Name = "Arial"
         style.Font.Size = 16
         style.Font.Bold = True
-
-        style = document.Styles("Normal")
 
         'Create table style
         Dim tStyle As Style = document.Styles.AddStyle("Table", "Normal")
@@ -267,7 +261,7 @@ Module Module1
 
         ' Output document and save
         '-------------------------
-        Dim renderer As New PdfDocumentRenderer(True)
+        Dim renderer As New PdfDocumentRenderer()
         renderer.Document = document
         renderer.RenderDocument()
 
