@@ -2,7 +2,6 @@ Public Class frmDefective
     Public parmRadioCache As String
     Public parmRadioNbr As Integer
     Public parmRadioId As Integer
-    Private oDT_Radio As DataTable
 
     Private Sub frmDefective_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports DORSARA
 
 ''' <summary>
@@ -8,7 +7,6 @@ Imports DORSARA
 ''' </summary>
 Public Class frmRadio
   '  Variables for General Methods
-  Dim wCount As Integer = 0
   Dim wSQL(1) As String
   Dim wError As String
   ''' <summary>
@@ -598,7 +596,6 @@ Public Class frmRadio
     ' Display the about box information
     Dim wAbout As New DORSARA.frmAbout
     Dim wCompanyAddressData As String
-    wCompanyAddressData = ""
     wCompanyAddressData = "Example Software, Inc." & vbCrLf
     wCompanyAddressData = wCompanyAddressData & "Springfield, ST 00000" & vbCrLf & vbCrLf
     wCompanyAddressData = wCompanyAddressData & "Email: support@examplesoftware.example" & vbCrLf
@@ -683,7 +680,6 @@ Public Class frmRadio
     End If
 
     txtFirstName.Text = oDR_Person.Item(9)
-    txtFirstName.Text = oDR_Person.Item(9)
     txtLastName.Text = oDR_Person.Item(10)
     txtPhone.Text = oDR_Person.Item(11).ToString
     txtResNbr1.Text = oDR_Person.Item(13).ToString
@@ -748,10 +744,9 @@ Public Class frmRadio
   Private Sub mnuEquipment_Waybills_Directory_Click(sender As Object, e As EventArgs) Handles mnuEquipment_Waybills_Directory.Click
 
     ' Copy the directory path to the clipboard
-    Clipboard.SetText(gWaybill_Directory.ToString)
+    Clipboard.SetText(gWaybill_Directory)
 
     'Display a message with the directory path for the waybill
-    Clipboard.SetText(gWaybill_Directory)
     MessageBox.Show("This is the directory where your Waybills are located." & vbCrLf & vbCrLf & gWaybill_Directory, gMsgText)
   End Sub
 
